@@ -12,6 +12,8 @@ Friend Class cSteam
         Dim httpResponse As HttpWebResponse = httpRequest.GetResponse
         Dim streamRead As New StreamReader(httpResponse.GetResponseStream)
         Dim content As String = streamRead.ReadToEnd
+        streamRead.Close()
+        httpResponse.Close()
         Dim Reg As New Regex(ProgramName + "=v(\d+).(\d+)=(.*?).rar")
         Dim ver = Reg.Matches(content)
 
@@ -29,7 +31,7 @@ Friend Class cSteam
                 Dim UpdDlg As New SaveFileDialog()
                 UpdDlg.FileName = System.IO.Path.GetFileName(GetVerLink)
                 If UpdDlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                    My.Computer.Network.DownloadFile(GetVerLink, UpdDlg.FileName)
+                    My.Computer.Network.DownloadFile(GetVerLink, UpdDlg.FileName, "", "", False, 100000, True)
                 End If
             End If
         End If
@@ -37,7 +39,11 @@ Friend Class cSteam
 
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AutoUpdate()
+        'Start without the update check when the site can't be reached
+        Try
+            AutoUpdate()
+        Catch ex As WebException
+        End Try
         'Open the text file and read it and load into the textbox
         If File.Exists("textboxfilter.txt") Then
             Using reader As New StreamReader("textboxfilter.txt")
@@ -77,6 +83,11 @@ Friend Class cSteam
     End Sub
 
     Private Sub ReplaceButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReplaceButton.Click
+        If customsound.Text = "" Or steamsound.Text = "" Then
+            MessageBox.Show("Field can't be empty!", "Error")
+            Exit Sub
+        End If
+
         Save()
         My.Computer.FileSystem.CopyFile(customsound.Text, steamsound.Text, True)
     End Sub
@@ -108,12 +119,20 @@ Friend Class cSteam
     End Sub
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip1.Click
+        If customsound.Text = "" Then
+            MessageBox.Show("Field can't be empty!", "Error")
+            Exit Sub
+        End If
 
         My.Computer.Clipboard.SetText(customsound.Text)
 
     End Sub
 
     Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip2.Click
+        If steamsound.Text = "" Then
+            MessageBox.Show("Field can't be empty!", "Error")
+            Exit Sub
+        End If
 
         My.Computer.Clipboard.SetText(steamsound.Text)
 
@@ -143,7 +162,7 @@ Friend Class cSteam
         SaveFileDialog1.FileName = "cSteam Modifier Custom Sounds"
         SaveFileDialog1.Filter = "Batch File (*.bat*)|*.bat"
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox9.Text, True)
+            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox9.Text, False, New System.Text.UTF8Encoding(False))
         End If
 
     End Sub

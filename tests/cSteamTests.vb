@@ -21,8 +21,6 @@ Public Class cSteamTests
         Environment.SetEnvironmentVariable("http_proxy", "http://" & listener.LocalEndpoint.ToString())
         Environment.SetEnvironmentVariable("PATH", Stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Stubs)
-        ' The update check leaves its response open, which holds a connection: the program checks once, the tests many times.
-        ServicePointManager.DefaultConnectionLimit = 100
     End Sub
 
     Sub New()
@@ -117,11 +115,21 @@ Public Class cSteamTests
     End Function
 
     <Fact>
-    Sub StartRestoresBothPathsWithoutPromptWhenCurrent()
+    Sub StartRestoresBothPathsWithoutPromptWhenCurrentOrOffline()
         File.WriteAllLines("textboxfilter.txt", {"/sounds/custom.wav", "/steam/Friends/Message.wav"})
-        Start()
-        Assert.Equal("/sounds/custom.wav", Window.customsound.Text)
-        Assert.Equal("/steam/Friends/Message.wav", Window.steamsound.Text)
+        Dim site = WebRequest.DefaultWebProxy
+        ' Offline: nothing answers on port 1.
+        For Each proxy In {site, New WebProxy("http://127.0.0.1:1")}
+            WebRequest.DefaultWebProxy = proxy
+            Window?.Dispose()
+            Try
+                Start()
+            Finally
+                WebRequest.DefaultWebProxy = site
+            End Try
+            Assert.Equal("/sounds/custom.wav", Window.customsound.Text)
+            Assert.Equal("/steam/Friends/Message.wav", Window.steamsound.Text)
+        Next
     End Sub
 
     <Fact>
@@ -129,7 +137,8 @@ Public Class cSteamTests
         For Each served In Directory.GetFiles(Path.Combine(Stubs, "updates"))
             File.Copy(served, Path.Combine(Site, Path.GetFileName(served)), True)
         Next
-        Start(Press("Yes"), Choose(Path.GetFullPath("update.rar")))
+        File.WriteAllText("update.rar", "v1.0")
+        Start(Press("Yes"), Choose(Path.GetFullPath("update.rar")), Press("OK"))
         Assert.Equal(File.ReadAllBytes(Path.Combine(Stubs, "updates", "cSteamMod-v1.1.rar")), File.ReadAllBytes("update.rar"))
     End Sub
 
@@ -148,6 +157,8 @@ Public Class cSteamTests
         Dim custom = Wave("custom.wav", 7), steam = Wave("Message.wav", 3)
         Start()
         Window.customsound.Text = custom
+        Run(AddressOf Window.ReplaceButton.PerformClick, AddressOf Dismiss)
+        Assert.Equal({"Field can't be empty!"}, Messages)
         Window.steamsound.Text = steam
         Window.ReplaceButton.PerformClick()
         Assert.Equal({custom, steam}, File.ReadAllLines("textboxfilter.txt"))
@@ -178,8 +189,12 @@ Public Class cSteamTests
 
     <Fact>
     Sub ClipCopiesEachPathToTheClipboard()
-        File.WriteAllLines("textboxfilter.txt", {"/sounds/custom.wav", "/steam/Friends/Message.wav"})
         Start()
+        Run(Sub() Click(Window.Clip1), AddressOf Dismiss)
+        Run(Sub() Click(Window.Clip2), AddressOf Dismiss)
+        Assert.Equal({"Field can't be empty!", "Field can't be empty!"}, Messages)
+        Window.customsound.Text = "/sounds/custom.wav"
+        Window.steamsound.Text = "/steam/Friends/Message.wav"
         Click(Window.Clip1)
         Assert.Equal("/sounds/custom.wav", Clipboard.GetText())
         Click(Window.Clip2)
@@ -212,13 +227,13 @@ Public Class cSteamTests
     End Sub
 
     <Fact>
-    Sub SaveAppendsTheScriptToTheChosenBatFile()
+    Sub SaveWritesTheScriptOverTheChosenBatFile()
         File.WriteAllLines("textboxfilter.txt", {"/sounds/custom.wav", "/steam/Friends/Message.wav"})
         File.WriteAllText("sound.bat", "@echo off" & vbCrLf)
         Start()
         Window.generateButton.PerformClick()
         Run(AddressOf Window.saveButton.PerformClick, Choose(Path.GetFullPath("sound.bat")), Press("OK"))
-        Assert.Equal("@echo off" & vbCrLf & Window.TextBox9.Text, File.ReadAllText("sound.bat"))
+        Assert.Equal(Text.Encoding.UTF8.GetBytes(Window.TextBox9.Text), File.ReadAllBytes("sound.bat"))
     End Sub
 
     <Fact>
