@@ -179,22 +179,21 @@ Public Class cSteamTests
     End Sub
 
     <Fact>
-    Sub PlayWithEmptyFieldWarnsAndPlaysNothing()
+    Sub PlayAndClipWithEmptyFieldWarnAndDoNothing()
         Start()
-        Run(Sub() Click(Window.Play1), AddressOf Dismiss)
-        Run(Sub() Click(Window.Play2), AddressOf Dismiss)
-        Assert.Equal({"Field can't be empty!", "Field can't be empty!"}, Messages)
+        Clipboard.SetText("before")
+        For Each picture In {Window.Play1, Window.Play2, Window.Clip1, Window.Clip2}
+            Run(Sub() Click(picture), AddressOf Dismiss)
+        Next
+        Assert.Equal(Enumerable.Repeat("Field can't be empty!", 4), Messages)
         Assert.False(File.Exists("played.raw"))
+        Assert.Equal("before", Clipboard.GetText())
     End Sub
 
     <Fact>
     Sub ClipCopiesEachPathToTheClipboard()
+        File.WriteAllLines("textboxfilter.txt", {"/sounds/custom.wav", "/steam/Friends/Message.wav"})
         Start()
-        Run(Sub() Click(Window.Clip1), AddressOf Dismiss)
-        Run(Sub() Click(Window.Clip2), AddressOf Dismiss)
-        Assert.Equal({"Field can't be empty!", "Field can't be empty!"}, Messages)
-        Window.customsound.Text = "/sounds/custom.wav"
-        Window.steamsound.Text = "/steam/Friends/Message.wav"
         Click(Window.Clip1)
         Assert.Equal("/sounds/custom.wav", Clipboard.GetText())
         Click(Window.Clip2)
