@@ -38,7 +38,7 @@ Friend Class cSteam
     End Sub
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub cSteam_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Start without the update check when the site can't be reached
         Try
             AutoUpdate()
@@ -100,7 +100,7 @@ Friend Class cSteam
 
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Play2.Click
+    Private Sub Play2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Play2.Click
         If steamsound.Text = "" Then
             MessageBox.Show("Field can't be empty!", "Error")
             Exit Sub
@@ -109,7 +109,7 @@ Friend Class cSteam
         My.Computer.Audio.Play(steamsound.Text, Microsoft.VisualBasic.AudioPlayMode.Background)
     End Sub
 
-    Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Play1.Click
+    Private Sub Play1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Play1.Click
         If customsound.Text = "" Then
             MessageBox.Show("Field can't be empty!", "Error")
             Exit Sub
@@ -118,7 +118,7 @@ Friend Class cSteam
         My.Computer.Audio.Play(customsound.Text, Microsoft.VisualBasic.AudioPlayMode.Background)
     End Sub
 
-    Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip1.Click
+    Private Sub Clip1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip1.Click
         If customsound.Text = "" Then
             MessageBox.Show("Field can't be empty!", "Error")
             Exit Sub
@@ -128,7 +128,7 @@ Friend Class cSteam
 
     End Sub
 
-    Private Sub PictureBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip2.Click
+    Private Sub Clip2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip2.Click
         If steamsound.Text = "" Then
             MessageBox.Show("Field can't be empty!", "Error")
             Exit Sub
@@ -149,7 +149,7 @@ Friend Class cSteam
         Process.Start("https://files.example/sounds/xfire_im_sound.wav")
     End Sub
 
-    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip3.Click
+    Private Sub Clip3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Clip3.Click
         If TextBox9.Text = "" Then
             MsgBox("Please generate the script before trying to copy it!")
         Else
@@ -167,7 +167,7 @@ Friend Class cSteam
 
     End Sub
 
-    Private Sub PictureBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GPL3.Click
+    Private Sub GPL3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GPL3.Click
         Process.Start("https://www.gnu.org/licenses/gpl-3.0.en.html")
 
     End Sub
@@ -176,7 +176,7 @@ Friend Class cSteam
 
     End Sub
 
-    Private Sub PictureBox2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
         Process.Start("https://code.example/sound-modifier")
 
     End Sub
